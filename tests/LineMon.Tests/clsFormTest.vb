@@ -56,6 +56,7 @@ Public MustInherit Class clsFormTest
     ''' </summary>
     Protected Shared Function Answer(ByVal act As Action, Optional ByVal respond As Action(Of Form) = Nothing) As String
         Dim Seen As String = ""
+        Dim Failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
@@ -64,11 +65,18 @@ Public MustInherit Class clsFormTest
                                ' Mono's message box keeps its text in this field.
                                Dim Msg As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", cFlags)
                                Seen = f.Text & ": " & If(Msg Is Nothing, "", Msg.GetValue(f))
-                               If respond Is Nothing Then f.Close() Else respond(f)
+                               Try
+                                   If respond Is Nothing Then f.Close() Else respond(f)
+                               Catch ex As Exception
+                                   ' Closed, so that a failing answer fails the test instead of hanging it.
+                                   Failure = ex
+                                   f.Close()
+                               End Try
                            End Sub
         t.Start()
         act()
         t.Dispose()
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
         Return Seen
     End Function
 
