@@ -3,6 +3,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsTitleStatusAndPortList()
+        Assert.Same(LineMon.My.MyProject.Forms.frmMain, Main)
         Assert.Equal("LineMon", Main.Text)
         Assert.Equal("Capture off", Main.tsslLogState.Text)
         Assert.Equal("Serial port closed", Main.tsslPortState.Text)
