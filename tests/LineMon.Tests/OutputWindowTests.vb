@@ -29,7 +29,7 @@ Public Class OutputWindowTests
                    Dim Rgb As List(Of TextBox) = Boxes.Where(Function(b) b.Left = Boxes.Max(Function(x) x.Left)).OrderBy(Function(b) b.Top).ToList
                    For i As Integer = 0 To 2
                        ' Typed: the dialog takes a text change only after a key press.
-                       GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Rgb(i), {New KeyPressEventArgs("0"c)})
+                       GetType(Control).GetMethod("OnKeyPress", cFlags).Invoke(Rgb(i), {New KeyPressEventArgs("0"c)})
                        Rgb(i).Text = {"0", "128", "255"}(i)
                    Next
                    Find(Of Button)(f, "OK").PerformClick()

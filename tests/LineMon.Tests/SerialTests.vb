@@ -12,8 +12,8 @@ Public Class SerialTests
     ''' Mono's SerialPort never raises DataReceived, so the test raises it as a port would.
     ''' </summary>
     Private Sub RaiseDataReceived()
-        Dim Args As Object = Activator.CreateInstance(GetType(IO.Ports.SerialDataReceivedEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {IO.Ports.SerialData.Chars}, Nothing)
-        GetType(IO.Ports.SerialPort).GetMethod("OnDataReceived", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Main.SerialPort, {Args})
+        Dim Args As Object = Activator.CreateInstance(GetType(IO.Ports.SerialDataReceivedEventArgs), cFlags, Nothing, {IO.Ports.SerialData.Chars}, Nothing)
+        GetType(IO.Ports.SerialPort).GetMethod("OnDataReceived", cFlags, Nothing, {Args.GetType}, Nothing).Invoke(Main.SerialPort, {Args})
     End Sub
 
     <Fact>

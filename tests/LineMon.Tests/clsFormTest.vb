@@ -6,7 +6,7 @@
 Public MustInherit Class clsFormTest
     Implements IDisposable
 
-    Private Const cFlags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Protected Const cFlags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     Protected Main As frmMain
 
