@@ -196,8 +196,7 @@ Public Class frmMain
             FontDialog1.Color = txtRxData.ForeColor
             FontDialog1.Font = txtRxData.Font
             FontDialog1.FontMustExist = True
-            FontDialog1.ShowDialog()
-            Call ApplyFont()
+            If FontDialog1.ShowDialog() = DialogResult.OK Then Call ApplyFont()
         Catch ex As Exception
             Dim msg As String = "Sorry, font not changed - wierd error. I don't believe the following system error message, but here it is anyway." & vbNewLine & vbNewLine
             MsgBox(msg & ex.Message, MsgBoxStyle.Information, "Wierd Font Error")
@@ -240,8 +239,7 @@ Public Class frmMain
         SaveFileDialog.Title = "Capture File"
         SaveFileDialog.InitialDirectory = DfltCaptureFilePath
         SaveFileDialog.FileName = DfltCaptureFileName
-        SaveFileDialog.ShowDialog()
-        CaptureFileName = SaveFileDialog.FileName
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then CaptureFileName = SaveFileDialog.FileName
         tsslFileName.Text = CaptureFileName
 
     End Sub
@@ -253,7 +251,7 @@ Public Class frmMain
             Case eDataType.Serial
 
                 ' Serial, disable UDP, enable Serial
-                Call ClosePortUdp()
+                If UdpState.IsOpen Then Call ClosePortUdp()
                 nudDataPortUdp.Enabled = False
                 cboComPortList.Enabled = True
                 gbBaud.Enabled = True
@@ -428,7 +426,8 @@ Public Class frmMain
         ' Trick to synchronize this update with the rest of the app is to tie it to the UI control
         txtRxData.BeginInvoke(New DisplayData(AddressOf updateTextBox), _
                            New Object() {receiveString})
-        tsslPortSettings.Text = "Source: " & UdpState.e.ToString()
+        txtRxData.BeginInvoke(New DisplayData(Sub(s) tsslPortSettings.Text = s), _
+                           New Object() {"Source: " & UdpState.e.ToString()})
 
         ' Re-arms the receive, so exactly one receive is pending per open client.
         UdpState.u.BeginReceive(New AsyncCallback(AddressOf ReceiveCallback), UdpState)
@@ -444,11 +443,11 @@ Public Class frmMain
         Try
 
             UdpState.u = New Net.Sockets.UdpClient(UdpState.e)
+            UdpState.IsOpen = True
             UdpState.u.BeginReceive(New AsyncCallback(AddressOf ReceiveCallback), UdpState)
             btnConnect.Text = cConnectButtonLabelDisconnect
 
             tsslPortSettings.Text = "Listening, " & UdpState.e.ToString()
-            UdpState.IsOpen = True
             tsslPortState.Text = UdpState.IsOpenString
 
         Catch ex As Net.Sockets.SocketException
@@ -484,7 +483,7 @@ Public Class frmMain
 
     Private Sub ClosePortSerial()
 
-        ' The status text changes only if Close succeeds, and errors are swallowed.
+        ' A failed Close is reported, and the button and status then follow the port's state.
         If SerialPort.IsOpen Then
             ' Change UI then close serial port
             Try
@@ -494,7 +493,9 @@ Public Class frmMain
                 btnConnect.Text = cConnectButtonLabelConnect
                 tsslPortState.Text = "Serial port closed"
             Catch ex As Exception
-
+                MsgBox("Cannot close serial port:" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Error")
+                If Not SerialPort.IsOpen Then btnConnect.Text = cConnectButtonLabelConnect
+                tsslPortState.Text = If(SerialPort.IsOpen, "Serial port open", "Serial port closed")
             End Try
 
         End If
@@ -752,7 +753,7 @@ Public Class frmMain
                 End Try
             End Try
 
-            Return True
+            Return success
 
         Catch ex2 As Exception
             success = False

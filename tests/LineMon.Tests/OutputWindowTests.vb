@@ -22,6 +22,14 @@ Public Class OutputWindowTests
         Assert.Equal(14, Main.txtRxData.Font.SizeInPoints, 0)
         Assert.Equal(Color.Red.ToArgb, Main.txtRxData.ForeColor.ToArgb)
 
+        Answer(Sub() Main.tsmiConfigureFont.PerformClick(),
+               Sub(f)
+                   Dim Sizes As ListBox = f.Controls.OfType(Of ListBox).First(Function(l) l.FindStringExact("8") >= 0)
+                   Sizes.SelectedIndex = Sizes.FindStringExact("8")
+                   Find(Of Button)(f, "Cancel").PerformClick()
+               End Sub)
+        Assert.Equal(14, Main.txtRxData.Font.SizeInPoints, 0)
+
         Answer(Sub() Main.TsmiConfigureWindowColorToolStripMenuItem.PerformClick(),
                Sub(f)
                    ' Red, green and blue are the right-hand column of boxes.

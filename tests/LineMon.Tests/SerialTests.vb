@@ -36,6 +36,10 @@ Public Class SerialTests
         RaiseDataReceived()
         Assert.True(WaitFor(Function() Main.txtRxData.Text = "from the device" & vbCrLf))
 
+        Main.rbDataSerial.PerformClick()
+        Assert.Equal("Serial port open", Main.tsslPortState.Text)
+        Assert.Equal("Disconnect", Main.btnConnect.Text)
+
         Main.rbBaud19200.PerformClick()
         Assert.True(Main.SerialPort.IsOpen)
         Assert.Equal(19200, Main.SerialPort.BaudRate)

@@ -10,6 +10,8 @@ Public Class UdpTests
     <Fact>
     Public Sub UdpShowsDatagramsAndReopensOnPortChange()
         Dim Port As Integer = FreeUdpPort()
+        Dim SetOffUiThread As Boolean = False
+        AddHandler Main.tsslPortSettings.TextChanged, Sub() SetOffUiThread = SetOffUiThread Or Main.InvokeRequired
         Main.rbDataUdp.PerformClick()
         Main.nudDataPortUdp.Value = Port
         Main.btnConnect.PerformClick()
@@ -18,7 +20,8 @@ Public Class UdpTests
 
         Send("first datagram", Port)
         Assert.True(WaitFor(Function() Main.txtRxData.Text = "first datagram"))
-        Assert.StartsWith("Source: 127.0.0.1:", Main.tsslPortSettings.Text)
+        Assert.True(WaitFor(Function() Main.tsslPortSettings.Text.StartsWith("Source: 127.0.0.1:")))
+        Assert.False(SetOffUiThread)
 
         Dim NewPort As Integer = FreeUdpPort()
         Main.nudDataPortUdp.Value = NewPort
