@@ -453,7 +453,7 @@ Public Class frmMain
         Catch ex As Net.Sockets.SocketException
             Dim Msg1, Msg2 As String
             Select Case ex.ErrorCode
-                Case 10048
+                Case Net.Sockets.SocketError.AddressAlreadyInUse
                     ' WINSOCK ERROR #10048
                     ' Only one usage of each socket address (protocol/network address/port) is normally permitted
                     Msg1 = "Cannot open UDP port " & PortNumber & " because it is already in use on this computer." & vbNewLine & vbNewLine
