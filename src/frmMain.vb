@@ -596,8 +596,7 @@ Public Class frmMain
         Dim n As Date = Now()
         ' Day of year plus the fraction of the day elapsed, with 1 January as day 1. For example,
         ' 1 February at 12:00:00 is 32 + 12/24 = 32.5, which prints as "32.5000000".
-        Dim ts As Double = n.DayOfYear + (n.Hour / 24) + (n.Minute / 1440) + (n.Second / 86400)
-        Return ts
+        Return n.DayOfYear + (n.Hour / 24) + (n.Minute / 1440) + (n.Second / 86400)
 
     End Function
 
