@@ -10,11 +10,11 @@ Public Class frmMain
 
     ' === Private enums ===
 
+    ''' <summary>
+    ''' These values are stored in radio button tags and the data type is saved in settings.
+    ''' Renumbering them breaks saved settings.
+    ''' </summary>
     Public Enum eDataType
-        ''' <summary>
-        ''' These values are stored in radio button tags and the data type is saved in settings.
-        ''' Renumbering them breaks saved settings.
-        ''' </summary>
         Udp = 1
         Serial = 2
     End Enum
